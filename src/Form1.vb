@@ -116,12 +116,11 @@ Public Class Form1
             '1ミリに対するピクセル数
             Dim sn As Decimal = TextBox8.Text
             pixs = TextBox8.Text
-            ' The side view origin uses the fixed 4 px per mm of the sheet, while the end view
-            ' centre xuqw is scaled by pixs. Changing pixs therefore moves the end view but not
-            ' the side view.
+            ' The side view origin and the end view centre xuqw both use the fixed 4 px per mm
+            ' of the sheet, so changing pixs moves neither view.
             Dim xus As Decimal = xorigin * 4 'ネジ側表示の基準位置(横)
             Dim yus As Decimal = yorigin * 4 '基準位置(縦)
-            Dim xuqw As Decimal = hxorgin * pixs '六角端面図の中心位置(横)
+            Dim xuqw As Decimal = hxorgin * 4 '六角端面図の中心位置(横)
             '*****************************************************
             PictureBox1.Image = New Bitmap(210 * bitmapsize, 297 * bitmapsize)
             Dim grap As Graphics = Graphics.FromImage(PictureBox1.Image)
