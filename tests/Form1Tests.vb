@@ -9,6 +9,10 @@ Public Class Form1Tests
         ' the folder of the command line's first argument: point it at this output folder, where
         ' the build copies the tables and Readme.txt, as when the program runs from its own.
         mono_runtime_set_main_args(1, {Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Tests.dll")})
+        ' GDI+ opens and closes an X connection as it starts, and the forms open theirs just after;
+        ' Xvfb can drop a connection opened so soon after another one closed. Start GDI+ first.
+        Dim font = SystemFonts.DefaultFont
+        Threading.Thread.Sleep(100)
     End Sub
 
     Private Shared Function Open() As Form1
