@@ -76,6 +76,7 @@ Public Class Form1
         End If
         ' Exceptions from drawing, from the table readers called below and from saving all land in
         ' the catch and show a message.
+        Dim fass As IO.StreamReader = Nothing
         Try
             Dim d1 As String
             Dim d2 As String
@@ -215,7 +216,7 @@ Public Class Form1
             '*********
             '六角ボルトのデータベースの読み取り
             Dim defolder As String = Application.StartupPath & "\" & "Hexagon unc1.csv"
-            Dim fass As New IO.StreamReader(defolder, System.Text.Encoding.GetEncoding("shift-jis"))
+            fass = New IO.StreamReader(defolder, System.Text.Encoding.GetEncoding("shift-jis"))
             Dim OBS As String
             Dim ns1 As String
             Dim hd1 As String
@@ -471,6 +472,7 @@ Public Class Form1
                         grap.DrawLine(whitepen, xus + bf + (rurln - hit2) / 2 + r11, yus + ds / 2, xus + bf + (rurln - hit2) / 2 + r11 + tx, yus + ds / 2 + 15 * sizpix)
                         ' This fresh pen has no caps, so the horizontal shelf under the call-out
                         ' has no arrowheads. When this branch is skipped, whitepen keeps its caps.
+                        whitepen.Dispose()
                         whitepen = New Pen(Color.Black, 2)
                         grap.DrawLine(whitepen, xus + bf + (rurln - hit2) / 2 + r11 + tx, yus + ds / 2 + 15 * sizpix, xus + bf + (rurln - hit2) / 2 + r11 + tx + 20 * sizpix, yus + ds / 2 + 15 * sizpix)
                     End If
@@ -550,12 +552,17 @@ Public Class Form1
             font_mb.Dispose()
             grap.Dispose()
             font_msb.Dispose()
+            font_s.Dispose()
+            whitepen.Dispose()
+            blackbpen.Dispose()
             'DISPOSE END
 
             savepic()
             openpic()
         Catch ex As Exception
             MsgBox("エラー　入力文字を確認してください。" + vbNewLine + ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If fass IsNot Nothing Then fass.Close()
         End Try
 
     End Sub
@@ -843,6 +850,7 @@ Public Class Form1
     Private Sub 説明書ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 説明書ToolStripMenuItem.Click
         Dim objSR As New IO.StreamReader(Application.StartupPath & "\Readme.txt", System.Text.Encoding.GetEncoding("shift-jis"))
         Dim trn As String = objSR.ReadToEnd()
+        objSR.Close()
 
         '説明書の表示
         Dim Form2 As New Form2

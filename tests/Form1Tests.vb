@@ -45,8 +45,8 @@ Public Class Form1Tests
         f.TextBox1.Text = diameter
         f.TextBox2.Text = length
         f.TextBox3.Text = material
-        ' 確定 leaves a font to the finalizer; libgdiplus has been seen to free a font family twice
-        ' when the finalizer deletes one while 確定 disposes its own: finalize the last ones first.
+        ' Fonts that no one disposed go to the finalizer; libgdiplus has been seen to free a font
+        ' family twice when the finalizer deletes one while 確定 disposes its own: finalize first.
         GC.Collect()
         GC.WaitForPendingFinalizers()
         Return Messages(AddressOf f.Button1.PerformClick)
