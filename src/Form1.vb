@@ -83,7 +83,6 @@ Public Class Form1
             Dim len As String
             Dim lent As Decimal
             Dim lenstr As String = Nothing
-            Dim hd As String
             Dim h As String
 
             '***呼び径の値チェック***
@@ -95,27 +94,22 @@ Public Class Form1
             lent = len
             h = len.Length
             If h = 1 Then
-                hd = len.Substring(0, 1)
                 ' Lengths are padded to three digits for the part number, so "5" becomes "005" and
                 ' "45" becomes "045". A non-numeric length has already thrown at the Decimal
                 ' conversion above.
                 lenstr = "00" & CDbl(len)
             ElseIf h = 2 Then
-                hd = len.Substring(0, 2)
                 lenstr = "0" & CDbl(len)
             Else
                 lenstr = CStr(CDbl(len))
             End If
 
             '六角端面図の中心位置
-            Dim xorgin As Decimal = TextBox6.Text
             hxorgin = TextBox6.Text
             'ネジ側表示頭部端面の位置
-            Dim xu1 As Decimal = TextBox7.Text
             xorigin = TextBox7.Text
 
             '1ミリに対するピクセル数
-            Dim sn As Decimal = TextBox8.Text
             pixs = TextBox8.Text
             ' The side view origin and the end view centre xuqw both use the fixed 4 px per mm
             ' of the sheet, so changing pixs moves neither view.
@@ -396,8 +390,7 @@ Public Class Form1
                     myPoints(5) = New Point(xuqw - vlh / 2, yus - fw / 2)
                     myPoints(6) = New Point(xuqw, yus - cpw / 2)
 
-                    Dim myPolygon() As Point = myPoints
-                    grap.DrawPolygon(whitepen, myPolygon)
+                    grap.DrawPolygon(whitepen, myPoints)
 
                     '寸法補助線の作成
                     grap.DrawLine(whitepen, xus + bf + rurln, yus - ds / 2 + vl, xus + bf + rurln, yus - ans / 2 - 44 * sizpix)
@@ -666,12 +659,6 @@ Public Class Form1
         Dim OBS As String
         Dim ns1 As String
         Dim ohd1 As String
-        Dim ohd2 As String
-        Dim ohd3 As String
-        Dim ohd4 As String
-        Dim ohd5 As String
-        Dim ohd6 As String
-        Dim ohd7 As String
         Dim nss As Decimal = 0.577D
         Dim C10 As String
         Dim C11 As String
@@ -683,24 +670,12 @@ Public Class Form1
             ns1 = OBS
             Dim hp() As String = ns1.Split(","c)
             ohd1 = hp(0)
-            ohd2 = hp(1)
-            ohd3 = hp(2)
-            ohd4 = hp(3)
-            ohd5 = hp(4)
-            ohd6 = hp(5)
-            ohd7 = hp(6)
             Dim C9 As String = hp(7)
             C10 = hp(10)
             C11 = hp(11)
             C12 = hp(12)
 
             ohd1 = ohd1.Replace("""", "")
-            ohd2 = ohd2.Replace("""", "")
-            ohd3 = ohd3.Replace("""", "")
-            ohd4 = ohd4.Replace("""", "")
-            ohd5 = ohd5.Replace("""", "")
-            ohd6 = ohd6.Replace("""", "")
-            ohd7 = ohd7.Replace("""", "")
             C9 = C9.Replace("""", "")
             C10 = C10.Replace("""", "")
             C11 = C11.Replace("""", "")
