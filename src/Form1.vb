@@ -79,26 +79,22 @@ Public Class Form1
         Dim fass As IO.StreamReader = Nothing
         Try
             Dim d1 As String
-            Dim d2 As String
             Dim len As String
             Dim lent As Decimal
             Dim lenstr As String = Nothing
-            Dim h As String
 
             '***呼び径の値チェック***
-            d2 = TextBox1.Text
-            d1 = UCase(d2)
+            d1 = UCase(TextBox1.Text)
 
             '****ボルトの長さを表示するためのもの****
             len = TextBox2.Text
             lent = len
-            h = len.Length
-            If h = 1 Then
+            If len.Length = 1 Then
                 ' Lengths are padded to three digits for the part number, so "5" becomes "005" and
                 ' "45" becomes "045". A non-numeric length has already thrown at the Decimal
                 ' conversion above.
                 lenstr = "00" & CDbl(len)
-            ElseIf h = 2 Then
+            ElseIf len.Length = 2 Then
                 lenstr = "0" & CDbl(len)
             Else
                 lenstr = CStr(CDbl(len))
@@ -123,11 +119,6 @@ Public Class Form1
             Dim whitepen As New Pen(Color.Black, 2)
             Dim blackbpen As New Pen(Color.Black, 3)
 
-            '****文字サイズ***********
-            Dim num2 As Decimal = New Decimal(20)
-            Dim num3 As Decimal = New Decimal(16)
-            Dim num4 As Decimal = New Decimal(12)
-            Dim num5 As Decimal = New Decimal(9)
             '****外枠の作成********
             grap.DrawRectangle(blackbpen, 12 * selpix, 12 * selpix, 186 * selpix, 273 * selpix)
             grap.DrawLine(blackbpen, 12 * selpix, 243 * selpix, 198 * selpix, 243 * selpix)
@@ -151,10 +142,10 @@ Public Class Form1
             grap.DrawString("▽", font_s, Brushes.Black, 160 * selpix, 25 * selpix)
             '*****************
             '表の文字列作成
-            Dim font_b As Font = New Font("ＭＳ Ｐゴシック", CType(num3, Single), FontStyle.Bold)
-            Dim font_fb As Font = New Font("ＭＳ Ｐゴシック", CType(num2, Single), FontStyle.Bold)
-            Dim font_mb As Font = New Font("ＭＳ Ｐゴシック", CType(num4, Single), FontStyle.Bold)
-            Dim font_msb As Font = New Font("ＭＳ Ｐゴシック", CType(num5, Single), FontStyle.Bold)
+            Dim font_b As Font = New Font("ＭＳ Ｐゴシック", 16, FontStyle.Bold)
+            Dim font_fb As Font = New Font("ＭＳ Ｐゴシック", 20, FontStyle.Bold)
+            Dim font_mb As Font = New Font("ＭＳ Ｐゴシック", 12, FontStyle.Bold)
+            Dim font_msb As Font = New Font("ＭＳ Ｐゴシック", 9, FontStyle.Bold)
             ' This tolerance table is fixed text. len margin.csv only supplies the length
             ' tolerance beside the length dimension.
             grap.DrawString("寸法区分", font_mb, Brushes.Black, 23 * selpix, 244 * selpix)
@@ -188,10 +179,7 @@ Public Class Form1
             grap.DrawString("サンプル工業株式会社", font_b, Brushes.Black, 69 * selpix, 278 * selpix)
 
             '材質の文字列
-            Dim hinm1 As String
-            Dim hinml As String
-            hinm1 = TextBox3.Text
-            hinml = UCase(hinm1)
+            Dim hinml As String = UCase(TextBox3.Text)
             Dim ss As Tuple(Of String, String)
             ss = mtmsd()
 
@@ -209,10 +197,8 @@ Public Class Form1
 
             '*********
             '六角ボルトのデータベースの読み取り
-            Dim defolder As String = Application.StartupPath & "\" & "Hexagon unc1.csv"
-            fass = New IO.StreamReader(defolder, System.Text.Encoding.GetEncoding("shift-jis"))
+            fass = New IO.StreamReader(Application.StartupPath & "\" & HEX_UBOLT, System.Text.Encoding.GetEncoding("shift-jis"))
             Dim OBS As String
-            Dim ns1 As String
             Dim hd1 As String
             Dim hd2 As String
             Dim hd3 As String
@@ -234,11 +220,10 @@ Public Class Form1
             '六角ボルトデータベース読み込み
             OBS = fass.ReadLine()
             Do While Not IsNothing(OBS)
-                ns1 = OBS
                 ' Lines are split on every comma before the quotes are stripped, so a quoted field
                 ' must not contain a comma. Every line, including any header, needs at least 15
                 ' fields, or the index throws into the error message box.
-                Dim hp() As String = ns1.Split(","c)
+                Dim hp() As String = OBS.Split(","c)
                 hd1 = hp(0)
                 hd15 = hp(1)
                 hd2 = hp(2)
@@ -573,21 +558,17 @@ Public Class Form1
         Dim dsnd As New IO.StreamReader(Application.StartupPath & "\" & TENP_FILE, System.Text.Encoding.GetEncoding("shift-jis"))
 
         Dim OBS As String
-        Dim ns1 As String
         Dim pns1 As String
         Dim pns1as As String
         Dim nas As String
 
-        Dim d1 As String = TextBox1.Text
-        Dim dnld As String = UCase(d1)
+        Dim dnld As String = UCase(TextBox1.Text)
         '****ボルトの長さ****
-        Dim len As String = TextBox2.Text
-        Dim lentnz As Decimal = len
+        Dim lentnz As Decimal = TextBox2.Text
 
         OBS = dsnd.ReadLine()
         Do While Not IsNothing(OBS)
-            ns1 = OBS
-            Dim pms() As String = ns1.Split(","c)
+            Dim pms() As String = OBS.Split(","c)
             pns1 = pms(0)
             din = pms(1)
             pns1as = pms(2)
@@ -650,14 +631,12 @@ Public Class Form1
     Private Function asnd() As Tuple(Of Decimal, Decimal) '円弧の角度を出す
         Dim asr As Decimal '上下の円弧の角度
         Dim asr2 As Decimal '中央の円弧の角度
-        Dim d1 As String = TextBox1.Text
-        Dim dnld As String = UCase(d1)
+        Dim dnld As String = UCase(TextBox1.Text)
 
         '六角ボルトdatabase
         Dim ass As New IO.StreamReader(Application.StartupPath & "\" & HEX_UBOLT, System.Text.Encoding.GetEncoding("shift-jis"))
 
         Dim OBS As String
-        Dim ns1 As String
         Dim ohd1 As String
         Dim nss As Decimal = 0.577D
         Dim C10 As String
@@ -667,8 +646,7 @@ Public Class Form1
         '六角ボルトデータベース読み込み
         OBS = ass.ReadLine()
         Do While Not IsNothing(OBS)
-            ns1 = OBS
-            Dim hp() As String = ns1.Split(","c)
+            Dim hp() As String = OBS.Split(","c)
             ohd1 = hp(0)
             Dim C9 As String = hp(7)
             C10 = hp(10)
@@ -715,8 +693,7 @@ Public Class Form1
         ' not a 50–80 row. The result stays Nothing when no row matches.
         Dim Mp2 As String
         Dim p1 As String
-        Dim len As String = TextBox2.Text
-        Dim lent As Decimal = len
+        Dim lent As Decimal = TextBox2.Text
         Dim dsnd As New IO.StreamReader(Application.StartupPath & "\" & LEN_MARGIN, System.Text.Encoding.GetEncoding("shift-jis"))
         p1 = dsnd.ReadLine()
         Do While Not IsNothing(p1)
@@ -748,10 +725,7 @@ Public Class Form1
         ' The last matching row wins, and both items stay Nothing without a match.
         Dim rtnz As String
         Dim rtnx As String
-        Dim hinm1 As String
-        Dim hinml As String
-        hinm1 = TextBox3.Text
-        hinml = UCase(hinm1)
+        Dim hinml As String = UCase(TextBox3.Text)
         Dim oshims As String
 
         Dim dsnd As New IO.StreamReader(Application.StartupPath & "\" & MATERIAL_FILE, System.Text.Encoding.GetEncoding("shift-jis"))
