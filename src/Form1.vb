@@ -51,7 +51,7 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If e.KeyChar = Chr(13) Then '13はEnterキー
+        If e.KeyChar = ControlChars.Cr Then 'CrはEnterキー
             'フォームのSelectNextControlメソッドを呼び出す
             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
             ' KeyPreview, set at load, lets the form see Enter before the focused control. Marking
@@ -107,11 +107,11 @@ Public Class Form1
 
             '1ミリに対するピクセル数
             pixs = TextBox8.Text
-            ' The side view origin and the end view centre xuqw both use the fixed 4 px per mm
-            ' of the sheet, so changing pixs moves neither view.
-            Dim xus As Decimal = xorigin * 4 'ネジ側表示の基準位置(横)
-            Dim yus As Decimal = yorigin * 4 '基準位置(縦)
-            Dim xuqw As Decimal = hxorgin * 4 '六角端面図の中心位置(横)
+            ' The side view origin and the end view centre xuqw both use selpix, the sheet's
+            ' fixed 4 px per mm, so changing pixs moves neither view.
+            Dim xus As Decimal = xorigin * selpix 'ネジ側表示の基準位置(横)
+            Dim yus As Decimal = yorigin * selpix '基準位置(縦)
+            Dim xuqw As Decimal = hxorgin * selpix '六角端面図の中心位置(横)
             '*****************************************************
             PictureBox1.Image = New Bitmap(210 * bitmapsize, 297 * bitmapsize)
             Dim grap As Graphics = Graphics.FromImage(PictureBox1.Image)
@@ -185,7 +185,7 @@ Public Class Form1
 
             ' This is the scale against the 4 px per mm sheet: pixs 8 prints "2/1" and pixs 6
             ' prints "1.5/1".
-            Dim hfract As Decimal = pixs / 4
+            Dim hfract As Decimal = pixs / selpix
             grap.DrawString("三角法", font_fb, Brushes.Black, 135 * selpix, 246 * selpix)
             grap.DrawString("六角ボルト", font_fb, Brushes.Black, 135 * selpix, 277 * selpix)
             ' The part number is HH, the upper-cased diameter, X, the padded length and the
