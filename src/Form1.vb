@@ -181,7 +181,7 @@ Public Class Form1
             '材質の文字列
             Dim hinml As String = UCase(TextBox3.Text)
             Dim ss As Tuple(Of String, String)
-            ss = mtmsd()
+            ss = readmaterial()
 
             ' This is the scale against the 4 px per mm sheet: pixs 8 prints "2/1" and pixs 6
             ' prints "1.5/1".
@@ -299,10 +299,10 @@ Public Class Form1
 
                     '円弧の作成（上下)
                     Dim angss As Tuple(Of Decimal, Decimal)
-                    ' asnd rereads this same row and takes its values from columns 7, 10 and 11,
+                    ' arcangles rereads this same row and takes its values from columns 7, 10 and 11,
                     ' the same columns as hd7, hd10 and hd11 here. They must stay in step, or the
                     ' arc angles will not fit these radii.
-                    angss = asnd()
+                    angss = arcangles()
                     ' Each arc's bounding square starts at xus, so the circle touches the end face
                     ' line. The sweep of Item1 runs from that touching point to the flat line at
                     ' yus ∓ fw / 2.
@@ -336,7 +336,7 @@ Public Class Form1
 
                     'ねじ長さの読み込み
                     Dim hdsh As Tuple(Of String, String, String)
-                    hdsh = nejians()
+                    hdsh = readthreadlength()
 
                     Dim hit As Decimal = CDec(hdsh.Item1)
                     Dim hit2 As Decimal = hit * pixs
@@ -476,7 +476,7 @@ Public Class Form1
                     ElseIf lent >= 100 Then
                         addcomp = 1 * sizpix
                     End If
-                    Dim lenm As String = lenmsd()
+                    Dim lenm As String = readlengthmargin()
                     grap.DrawString(lenm, font_msb, Brushes.Black, xus + bf + rurln / 2 + addcomp, yus - ans / 2 - 36 * sizpix)
                     If lent < hit + 3 * C Then
                         grap.DrawString("全ネジ", font_mb, Brushes.Black, xus + bf + rurln / 2 + 1 * sizpix, yus - ds / 2 - 60 * sizpix)
@@ -488,7 +488,7 @@ Public Class Form1
                         grap.DrawString(hdsh.Item1, font_mb, Brushes.Black, xus + bf + rurln - hit2 / 2 - 2 * vl, yus - ds / 2 - 23 * sizpix - 4 * sizpix)
                     End If
                     Dim hdsh2 As Tuple(Of String, String, String)
-                    hdsh2 = nejians()
+                    hdsh2 = readthreadlength()
                     If lent > hit + 3 * C Then
                         ' Column 2 of the screw margin row is placed 3 mm above column 3. hd3 over
                         ' hd4, hd8 over hd9 and hd6 beside hd5 use the same stacked layout.
@@ -546,7 +546,7 @@ Public Class Form1
     End Sub
 
     'ねじ長さ読み込み関数
-    Private Function nejians() As Tuple(Of String, String, String)
+    Private Function readthreadlength() As Tuple(Of String, String, String)
         ' Returns the thread length, then columns 2 and 3 of the screw margin row that covers that
         ' thread length.
         Dim dnas As String = Nothing
@@ -628,7 +628,7 @@ Public Class Form1
     ''' Returns the sweep angles in degrees for the upper and lower arcs and for the centre arc,
     ''' recomputed with the same formulas as the drawing code.
     ''' </summary>
-    Private Function asnd() As Tuple(Of Decimal, Decimal) '円弧の角度を出す
+    Private Function arcangles() As Tuple(Of Decimal, Decimal) '円弧の角度を出す
         Dim asr As Decimal '上下の円弧の角度
         Dim asr2 As Decimal '中央の円弧の角度
         Dim dnld As String = UCase(TextBox1.Text)
@@ -688,7 +688,7 @@ Public Class Form1
     End Function
 
     '長さ寸法の許容差読み込み関数
-    Private Function lenmsd() As String
+    Private Function readlengthmargin() As String
         ' Uses the same ranges as the screw margin table, so a length of 50 matches a 30–50 row,
         ' not a 50–80 row. The result stays Nothing when no row matches.
         Dim Mp2 As String
@@ -720,7 +720,7 @@ Public Class Form1
     End Function
 
     '材質を選択し対応する必要情報を返す
-    Private Function mtmsd() As Tuple(Of String, String)
+    Private Function readmaterial() As Tuple(Of String, String)
         ' Only the input is upper-cased, so material codes in column 0 must already be upper case.
         ' The last matching row wins, and both items stay Nothing without a match.
         Dim rtnz As String

@@ -168,25 +168,25 @@ Public Class Form1Tests
         Dim f = Open()
         f.TextBox1.Text = "3/8"
         f.TextBox2.Text = "159"
-        Assert.Equal(Tuple.Create("25.4", "+0.84", "0"), LookUp(f, "nejians"))
+        Assert.Equal(Tuple.Create("25.4", "+0.84", "0"), LookUp(f, "readthreadlength"))
         f.TextBox2.Text = "160"
-        Assert.Equal(Tuple.Create("31.75", "+1.0", "0"), LookUp(f, "nejians"))
+        Assert.Equal(Tuple.Create("31.75", "+1.0", "0"), LookUp(f, "readthreadlength"))
     End Sub
 
     <Fact>
     Public Sub ToleranceRowIncludesItsUpperBound()
         Dim f = Open()
         f.TextBox2.Text = "50"
-        Assert.Equal("±0.5", LookUp(f, "lenmsd"))
+        Assert.Equal("±0.5", LookUp(f, "readlengthmargin"))
         f.TextBox2.Text = "50.5"
-        Assert.Equal("±0.6", LookUp(f, "lenmsd"))
+        Assert.Equal("±0.6", LookUp(f, "readlengthmargin"))
     End Sub
 
     <Fact>
     Public Sub LowerCaseMaterialCodeFindsItsRow()
         Dim f = Open()
         f.TextBox3.Text = "a"
-        Assert.Equal("SCM435", CType(LookUp(f, "mtmsd"), Tuple(Of String, String)).Item1)
+        Assert.Equal("SCM435", CType(LookUp(f, "readmaterial"), Tuple(Of String, String)).Item1)
     End Sub
 
     <Fact>
