@@ -8,9 +8,9 @@ Public Class Form1
     ''' <summary>
     ''' All tables are read from the startup folder as Shift-JIS text.
     ''' </summary>
-    Private Const PICSE_FILE As String = "hexagonholt.bmp"
-    Private Const HEX_UBOLT As String = "Hexagon unc1.csv"
-    Private Const TENP_FILE As String = "temp unc 2.csv"
+    Private Const PICTURE_FILE As String = "hexagonholt.bmp"
+    Private Const HEXAGON_BOLT As String = "Hexagon unc1.csv"
+    Private Const THREAD_LENGTH As String = "temp unc 2.csv"
     Private Const LEN_MARGIN As String = "len margin.csv"
     Private Const MATERIAL_FILE As String = "material.csv"
     Private Const SCREW_MARGIN As String = "screw margin.csv"
@@ -36,7 +36,7 @@ Public Class Form1
     ''' 120 mm from the top, i.e. 480 px, is the common centre line of the side and end views.
     ''' </summary>
     Private yorigin As Decimal = 120 '最上段からの高さ
-    Private hxorgin As Decimal '六角端面図の中心位置
+    Private hxorigin As Decimal '六角端面図の中心位置
 
 #End Region
 
@@ -101,7 +101,7 @@ Public Class Form1
             End If
 
             '六角端面図の中心位置
-            hxorgin = TextBox6.Text
+            hxorigin = TextBox6.Text
             'ネジ側表示頭部端面の位置
             xorigin = TextBox7.Text
 
@@ -111,7 +111,7 @@ Public Class Form1
             ' fixed 4 px per mm, so changing pixs moves neither view.
             Dim xus As Decimal = xorigin * selpix 'ネジ側表示の基準位置(横)
             Dim yus As Decimal = yorigin * selpix '基準位置(縦)
-            Dim xuqw As Decimal = hxorgin * selpix '六角端面図の中心位置(横)
+            Dim xuqw As Decimal = hxorigin * selpix '六角端面図の中心位置(横)
             '*****************************************************
             PictureBox1.Image = New Bitmap(210 * bitmapsize, 297 * bitmapsize)
             Dim grap As Graphics = Graphics.FromImage(PictureBox1.Image)
@@ -197,7 +197,7 @@ Public Class Form1
 
             '*********
             '六角ボルトのデータベースの読み取り
-            fass = New IO.StreamReader(Application.StartupPath & "\" & HEX_UBOLT, System.Text.Encoding.GetEncoding("shift-jis"))
+            fass = New IO.StreamReader(Application.StartupPath & "\" & HEXAGON_BOLT, System.Text.Encoding.GetEncoding("shift-jis"))
             Dim OBS As String
             Dim hd1 As String
             Dim hd2 As String
@@ -555,7 +555,7 @@ Public Class Form1
         Dim din As String
 
         'ねじ長さ読み込みdatabase
-        Dim dsnd As New IO.StreamReader(Application.StartupPath & "\" & TENP_FILE, System.Text.Encoding.GetEncoding("shift-jis"))
+        Dim dsnd As New IO.StreamReader(Application.StartupPath & "\" & THREAD_LENGTH, System.Text.Encoding.GetEncoding("shift-jis"))
 
         Dim OBS As String
         Dim pns1 As String
@@ -634,7 +634,7 @@ Public Class Form1
         Dim dnld As String = UCase(TextBox1.Text)
 
         '六角ボルトdatabase
-        Dim ass As New IO.StreamReader(Application.StartupPath & "\" & HEX_UBOLT, System.Text.Encoding.GetEncoding("shift-jis"))
+        Dim ass As New IO.StreamReader(Application.StartupPath & "\" & HEXAGON_BOLT, System.Text.Encoding.GetEncoding("shift-jis"))
 
         Dim OBS As String
         Dim ohd1 As String
@@ -667,15 +667,15 @@ Public Class Form1
                 Dim otp As Decimal = (ocpw / 2 - oans / 2) * nss
                 Dim otp1 As Decimal = (oans / 2 - ofw / 2) * 2
                 Dim otp1as As Decimal = otp1 * otp1 / 8 / otp + otp / 2
-                Dim snikutel As Decimal = (oans / 2 - ofw / 2) / otp1as
+                Dim asrsin As Decimal = (oans / 2 - ofw / 2) / otp1as
 
                 ' Half the chord over the radius is the sine of the half-angle. By the radius
                 ' formula this ratio never exceeds 1, so Asin stays defined.
-                asr = Asin(Convert.ToDouble(snikutel)) * (180 / PI) '度数に変更
+                asr = Asin(asrsin) * (180 / PI) '度数に変更
 
                 Dim otp2as As Decimal = ofw * ofw / 8 / otp + otp / 2
-                Dim asr2ek As Decimal = ofw / 2 / otp2as
-                asr2 = Asin(Convert.ToDouble(asr2ek)) * (180 / PI) '度数に変更
+                Dim asr2sin As Decimal = ofw / 2 / otp2as
+                asr2 = Asin(asr2sin) * (180 / PI) '度数に変更
             End If
 
             OBS = ass.ReadLine()
@@ -762,14 +762,14 @@ Public Class Form1
     ''' </summary>
     Private Sub savepic()
         If Me.PictureBox1.Image IsNot Nothing Then
-            Me.PictureBox1.Image.Save(Application.StartupPath & "\" & PICSE_FILE)
+            Me.PictureBox1.Image.Save(Application.StartupPath & "\" & PICTURE_FILE)
         End If
     End Sub
 
     Private Sub openpic()
         ' Opens the saved file with the program associated with its extension, so it must run
         ' after savepic.
-        Call System.Diagnostics.Process.Start(Application.StartupPath & "\" & PICSE_FILE)
+        Call System.Diagnostics.Process.Start(Application.StartupPath & "\" & PICTURE_FILE)
     End Sub
 
 #End Region
