@@ -25,7 +25,7 @@ Partial Class Form1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.ファイルFToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.印刷ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.編集EToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.表示VToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ヘルプToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.説明書ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -63,7 +63,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ファイルFToolStripMenuItem, Me.印刷ToolStripMenuItem, Me.表示VToolStripMenuItem, Me.ヘルプToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ファイルFToolStripMenuItem, Me.編集EToolStripMenuItem, Me.表示VToolStripMenuItem, Me.ヘルプToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(943, 24)
@@ -76,11 +76,11 @@ Partial Class Form1
         Me.ファイルFToolStripMenuItem.Size = New System.Drawing.Size(66, 20)
         Me.ファイルFToolStripMenuItem.Text = "ファイル(&F)"
         '
-        '印刷ToolStripMenuItem
+        '編集EToolStripMenuItem
         '
-        Me.印刷ToolStripMenuItem.Name = "印刷ToolStripMenuItem"
-        Me.印刷ToolStripMenuItem.Size = New System.Drawing.Size(56, 20)
-        Me.印刷ToolStripMenuItem.Text = "編集(&E)"
+        Me.編集EToolStripMenuItem.Name = "編集EToolStripMenuItem"
+        Me.編集EToolStripMenuItem.Size = New System.Drawing.Size(56, 20)
+        Me.編集EToolStripMenuItem.Text = "編集(&E)"
         '
         '表示VToolStripMenuItem
         '
@@ -405,7 +405,7 @@ Partial Class Form1
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents ファイルFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents 印刷ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 編集EToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 表示VToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ヘルプToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument

@@ -784,7 +784,7 @@ Public Class Form1
         MsgBox("現在開発中" + vbNewLine + "使用できません。")
     End Sub
 
-    Private Sub 印刷ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 印刷ToolStripMenuItem.Click
+    Private Sub 編集EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 編集EToolStripMenuItem.Click
         MsgBox("現在開発中" + vbNewLine + "使用できません。")
     End Sub
 

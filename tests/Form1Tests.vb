@@ -92,7 +92,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub FileEditAndViewAreNotReady()
         Dim f = Open()
-        For Each item In {f.ファイルFToolStripMenuItem, f.印刷ToolStripMenuItem, f.表示VToolStripMenuItem}
+        For Each item In {f.ファイルFToolStripMenuItem, f.編集EToolStripMenuItem, f.表示VToolStripMenuItem}
             Assert.Equal({"現在開発中" & vbNewLine & "使用できません。"}, Messages(AddressOf item.PerformClick))
         Next
     End Sub
