@@ -212,7 +212,7 @@ Public Class Form1
             Dim hd11 As String
             Dim hd12 As String
             Dim C1 As String
-            Dim hd15 As String
+            Dim threadname As String
             ' 0.577 is tan 30° to three places. A flat seen from the side is the across-flats
             ' width times tan 30°, e.g. 17 × 0.577 ≈ 9.81.
             Dim nss As Decimal = 0.577D
@@ -225,7 +225,7 @@ Public Class Form1
                 ' fields, or the index throws into the error message box.
                 Dim hp() As String = OBS.Split(","c)
                 hd1 = hp(0)
-                hd15 = hp(1)
+                threadname = hp(1)
                 hd2 = hp(2)
                 hd3 = hp(3)
                 hd4 = hp(4)
@@ -240,7 +240,7 @@ Public Class Form1
                 C1 = hp(14)
 
                 hd1 = hd1.Replace("""", "")
-                hd15 = hd15.Replace("""", "")
+                threadname = threadname.Replace("""", "")
                 hd2 = hd2.Replace("""", "")
                 hd3 = hd3.Replace("""", "")
                 hd4 = hd4.Replace("""", "")
@@ -498,7 +498,7 @@ Public Class Form1
 
                     'R値の表示
                     grap.DrawString("R" & hd12, font_mb, Brushes.Black, xus + bf + arwx - 2 * sizpix, yus + ds / 2 + arwy)
-                    grap.DrawString(hd15, font_mb, Brushes.Black, xus + bf + rurln - 2 * vl + rx - 3 * sizpix, yus + ds / 2 + ry)
+                    grap.DrawString(threadname, font_mb, Brushes.Black, xus + bf + rurln - 2 * vl + rx - 3 * sizpix, yus + ds / 2 + ry)
 
                     '六角端面図の寸法の表示
                     grap.DrawString(hd7, font_mb, Brushes.Black, xuqw - 7 * sizpix, yus - fw / 2 - 16 * sizpix - 5 * sizpix)
@@ -691,7 +691,7 @@ Public Class Form1
     Private Function readlengthmargin() As String
         ' Uses the same ranges as the screw margin table, so a length of 50 matches a 30–50 row,
         ' not a 50–80 row. The result stays Nothing when no row matches.
-        Dim Mp2 As String
+        Dim lenmargin As String = Nothing
         Dim p1 As String
         Dim lent As Decimal = TextBox2.Text
         Dim dsnd As New IO.StreamReader(Application.StartupPath & "\" & LEN_MARGIN, System.Text.Encoding.GetEncoding("shift-jis"))
@@ -708,7 +708,7 @@ Public Class Form1
 
             If CDec(pn1) < lent Then
                 If CDec(pn2) >= lent Then
-                    Mp2 = pn3
+                    lenmargin = pn3
                 End If
             End If
             p1 = dsnd.ReadLine()
@@ -716,15 +716,15 @@ Public Class Form1
 
         dsnd.Close()
 
-        Return Mp2
+        Return lenmargin
     End Function
 
     '材質を選択し対応する必要情報を返す
     Private Function readmaterial() As Tuple(Of String, String)
         ' Only the input is upper-cased, so material codes in column 0 must already be upper case.
         ' The last matching row wins, and both items stay Nothing without a match.
-        Dim rtnz As String
-        Dim rtnx As String
+        Dim materialname As String = Nothing
+        Dim heattreatment As String = Nothing
         Dim hinml As String = UCase(TextBox3.Text)
         Dim oshims As String
 
@@ -741,15 +741,15 @@ Public Class Form1
             osim3 = osim3.Replace("""", "")
 
             If hinml = osim1 Then
-                rtnz = osim2
-                rtnx = osim3
+                materialname = osim2
+                heattreatment = osim3
             End If
             oshims = dsnd.ReadLine()
         Loop
 
         dsnd.Close()
 
-        Return Tuple.Create(rtnz, rtnx)
+        Return Tuple.Create(materialname, heattreatment)
 
     End Function
 
